@@ -87,6 +87,6 @@ Public Class Navigate
     End Sub
 
     Private Sub btnedit_Click(sender As System.Object, e As System.EventArgs) Handles btnedit.Click
-        popup.ShowDialog()
+        popup.Show()
     End Sub
 End Class
