@@ -186,20 +186,20 @@ Public Class popup
     Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PixEditItem.Click
         'picture chooser launch
         OpenFileDialog1.Title = "Please Select a File"
-        OpenFileDialog1.InitialDirectory = Application.StartupPath() + "\Images"
+        OpenFileDialog1.InitialDirectory = Path.Combine(Application.StartupPath(), "Images")
         OpenFileDialog1.ShowDialog()
         ' A blank path means the dialog was cancelled or nothing was picked.
         If tempholder <> "" Then
             ' This is a substring test on the folder. Any folder whose path contains
-            ' Datasheets\Images passes.
-            If Path.GetDirectoryName(tempholder).Contains("Datasheets\Images") Then
+            ' Datasheets\Images (Datasheets/Images on Linux) passes.
+            If Path.GetDirectoryName(tempholder).Contains(Path.Combine("Datasheets", "Images")) Then
                 MyFile.Load(FileLoc)
                 MyXMLNode = MyFile.SelectSingleNode(Navigate.origindata)
                 filename = Path.GetFileName(tempholder)
                 ' Only a relative path is stored. For example, ...\Datasheets\Images\r1.jpg is
-                ' stored as Images\r1.jpg, which Image.FromFile later resolves against the working
-                ' directory.
-                MyXMLNode.ChildNodes(13).InnerText = "Images\" + filename
+                ' stored as Images\r1.jpg (Images/r1.jpg on Linux), which Image.FromFile later
+                ' resolves against the working directory.
+                MyXMLNode.ChildNodes(13).InnerText = Path.Combine("Images", filename)
                 MyFile.Save(FileLoc)
                 tempholder = ""
                 MsgBox("The Item Graphic is set")
@@ -219,14 +219,14 @@ Public Class popup
     Private Sub pixloc_Click(sender As System.Object, e As System.EventArgs) Handles pixeditloc.Click
         OpenFileDialog1.Title = "Please Select a File"
 
-        OpenFileDialog1.InitialDirectory = Application.StartupPath() + "\Locations"
+        OpenFileDialog1.InitialDirectory = Path.Combine(Application.StartupPath(), "Locations")
         OpenFileDialog1.ShowDialog()
         If tempholder <> "" Then
-            If Path.GetDirectoryName(tempholder).Contains("Datasheets\Locations") Then
+            If Path.GetDirectoryName(tempholder).Contains(Path.Combine("Datasheets", "Locations")) Then
                 MyFile.Load(FileLoc)
                 MyXMLNode = MyFile.SelectSingleNode(Navigate.origindata)
                 filename = Path.GetFileName(tempholder)
-                MyXMLNode.ChildNodes(12).InnerText = "Locations\" + filename
+                MyXMLNode.ChildNodes(12).InnerText = Path.Combine("Locations", filename)
                 MyFile.Save(FileLoc)
                 tempholder = ""
                 MsgBox("The Location Graphic is set")
@@ -278,9 +278,13 @@ Public Class popup
         MyFile.Load(FileLoc)
         MyXMLNode = MyFile.SelectSingleNode(Navigate.origindata)
         tempholder = MyXMLNode.ChildNodes(11).InnerText
-        ' Opens the stored file name, relative to the working directory, with the program Windows
-        ' associates with it.
-        Process.Start(tempholder)
+        ' Opens the stored file name, relative to the working directory, with the program the
+        ' system associates with it: through xdg-open on Linux, where Process.Start runs only programs.
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Process.Start("xdg-open", """" & tempholder & """")
+        Else
+            Process.Start(tempholder)
+        End If
 
     End Sub
     Private Sub btnfrm2Delete_Click(sender As System.Object, e As System.EventArgs) Handles btnEditDelete.Click
@@ -411,13 +415,13 @@ Public Class popup
 
     Private Sub btnsetnewloc_Click(sender As System.Object, e As System.EventArgs) Handles btnsetnewloc.Click
         OpenFileDialog1.Title = "Please Select a File"
-        OpenFileDialog1.InitialDirectory = Application.StartupPath() + "\Locations"
+        OpenFileDialog1.InitialDirectory = Path.Combine(Application.StartupPath(), "Locations")
 
         OpenFileDialog1.ShowDialog()
         If tempholder <> "" Then
-            If Path.GetDirectoryName(tempholder).Contains("Datasheets\Locations") Then
+            If Path.GetDirectoryName(tempholder).Contains(Path.Combine("Datasheets", "Locations")) Then
                 filename = Path.GetFileName(tempholder)
-                locnewfilename = "Locations\" + filename
+                locnewfilename = Path.Combine("Locations", filename)
                 ' Loads through the relative path, so the picture must also be reachable from the
                 ' working directory.
                 PixNewLoc.Image = Image.FromFile(locnewfilename)
@@ -431,12 +435,12 @@ Public Class popup
 
     Private Sub btnsetnewpix_Click(sender As System.Object, e As System.EventArgs) Handles btnsetnewpix.Click
         OpenFileDialog1.Title = "Please Select a File"
-        OpenFileDialog1.InitialDirectory = Application.StartupPath() + "\Images"
+        OpenFileDialog1.InitialDirectory = Path.Combine(Application.StartupPath(), "Images")
         OpenFileDialog1.ShowDialog()
         If tempholder <> "" Then
-            If Path.GetDirectoryName(tempholder).Contains("Datasheets\Images") Then
+            If Path.GetDirectoryName(tempholder).Contains(Path.Combine("Datasheets", "Images")) Then
                 filename = Path.GetFileName(tempholder)
-                pixnewfilename = "Images\" + filename
+                pixnewfilename = Path.Combine("Images", filename)
                 PixNewItem.Image = Image.FromFile(pixnewfilename)
             Else
                 MsgBox("Item Pictures can only come from the Images Folder")

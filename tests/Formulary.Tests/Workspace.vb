@@ -34,8 +34,9 @@ Public Class Workspace
         Dim handle = poster.Handle
     End Sub
 
-    Public Sub Picture(name As String)
-        Using bmp As New Drawing.Bitmap(4, 4)
+    ''' <summary>Makes a picture at name inside Datasheets/, side pixels square.</summary>
+    Public Sub Picture(name As String, Optional side As Integer = 4)
+        Using bmp As New Drawing.Bitmap(side, side)
             bmp.Save(Path.Combine(Folder, name), Drawing.Imaging.ImageFormat.Jpeg)
         End Using
     End Sub
@@ -149,6 +150,34 @@ Public Class Workspace
                    End If
                End Sub
     End Function
+
+    ''' <summary>
+    ''' A step that chooses file in the editor's open-file dialog as a user types it: first its
+    ''' folder, which the dialog goes to, then the file. Where file is Nothing, it cancels.
+    ''' </summary>
+    Public Function Choose(file As String) As Action
+        Return Sub()
+                   Dim dialog As OpenFileDialog = Editor.OpenFileDialog1
+                   If file Is Nothing Then
+                       CType(Part(dialog, "cancelButton"), Button).PerformClick()
+                       Return
+                   End If
+                   Dim chosen As String = Path.Combine(Folder, file)
+                   For Each typed In {Path.GetDirectoryName(chosen), chosen}
+                       Part(dialog, "fileNameComboBox").Text = typed
+                       CType(Part(dialog, "openSaveButton"), Button).PerformClick()
+                   Next
+               End Sub
+    End Function
+
+    Shared Function Part(dialog As FileDialog, name As String) As Control
+        Return GetType(FileDialog).GetField(name, BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(dialog)
+    End Function
+
+    ''' <summary>A click on a control that has no PerformClick, such as a PictureBox.</summary>
+    Public Shared Sub Click(target As Control)
+        GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {EventArgs.Empty})
+    End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Global.Formulary.My.MyProject.Forms.popup = Nothing
