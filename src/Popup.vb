@@ -31,7 +31,7 @@ Public Class popup
     ''' <summary>
     ''' Holds the path picked in OpenFileDialog1; only FileOk sets it. A cancelled dialog leaves it
     ''' unchanged, and the handlers treat blank as cancelled, so it must be blank before ShowDialog
-    ''' for a cancel to be seen.
+    ''' for a cancel to be seen: every handler leaves it blank when it returns.
     ''' </summary>
     Dim tempholder As String
     Dim MyXMLNode As XmlNode
@@ -82,31 +82,29 @@ Public Class popup
         If MyNode.ChildNodes(12).InnerText <> "" Then
             Try
                 Dim bmp As New Bitmap(Image.FromFile(MyNode.ChildNodes(12).InnerText))
-
+                pixeditloc.Image = Image.FromFile(MyNode.ChildNodes(12).InnerText)
             Catch ex As Exception
                 MessageBox.Show("This file is not a graphic")
 
             End Try
-            pixeditloc.Image = Image.FromFile(MyNode.ChildNodes(12).InnerText)
         Else
             pixeditloc.Image = Image.FromFile("no_image.jpg")
         End If
         If MyNode.ChildNodes(13).InnerText <> "" Then
             Try
                 Dim bmp As New Bitmap(Image.FromFile(MyNode.ChildNodes(13).InnerText))
-
+                PixEditItem.Image = Image.FromFile(MyNode.ChildNodes(13).InnerText)
             Catch ex As Exception
                 MessageBox.Show("This file is not a graphic")
 
             End Try
-            PixEditItem.Image = Image.FromFile(MyNode.ChildNodes(13).InnerText)
         Else
             PixEditItem.Image = Image.FromFile("no_image.jpg")
-            If MyNode.ChildNodes(11).InnerText = "" Then
-                BtnEditgetdata.Visible = False
-            Else
-                BtnEditgetdata.Visible = True
-            End If
+        End If
+        If MyNode.ChildNodes(11).InnerText = "" Then
+            BtnEditgetdata.Visible = False
+        Else
+            BtnEditgetdata.Visible = True
         End If
 
 
@@ -201,7 +199,6 @@ Public Class popup
                 ' resolves against the working directory.
                 MyXMLNode.ChildNodes(13).InnerText = Path.Combine("Images", filename)
                 MyFile.Save(FileLoc)
-                tempholder = ""
                 MsgBox("The Item Graphic is set")
                 Refresh()
             Else
@@ -211,6 +208,7 @@ Public Class popup
 
             MsgBox("This operation is cancelled")
         End If
+        tempholder = ""
 
     End Sub
     ''' <summary>
@@ -228,7 +226,6 @@ Public Class popup
                 filename = Path.GetFileName(tempholder)
                 MyXMLNode.ChildNodes(12).InnerText = Path.Combine("Locations", filename)
                 MyFile.Save(FileLoc)
-                tempholder = ""
                 MsgBox("The Location Graphic is set")
                 Refresh()
             Else
@@ -238,6 +235,7 @@ Public Class popup
 
             MsgBox("This operation is cancelled")
         End If
+        tempholder = ""
 
     End Sub
 
@@ -261,6 +259,7 @@ Public Class popup
             MsgBox("This operation is cancelled")
 
         End If
+        tempholder = ""
 
     End Sub
     Private Sub Btnfrm2save_Click(sender As System.Object, e As System.EventArgs) Handles BtnEditsave.Click
@@ -285,6 +284,7 @@ Public Class popup
         Else
             Process.Start(tempholder)
         End If
+        tempholder = ""
 
     End Sub
     Private Sub btnfrm2Delete_Click(sender As System.Object, e As System.EventArgs) Handles btnEditDelete.Click
@@ -461,8 +461,8 @@ Public Class popup
             MsgBox("The Datasheet is chosen")
         Else
             MsgBox("This operation is cancelled")
-            tempholder = ""
         End If
+        tempholder = ""
     End Sub
 
     Private Sub btnnewexit_Click(sender As System.Object, e As System.EventArgs) Handles btnnewexit.Click

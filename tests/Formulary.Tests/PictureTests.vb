@@ -110,4 +110,51 @@ Public Class PictureTests
             Assert.Equal("sheet.txt" & image & location, space.Read("//Device[2]/Datasheet") & space.Read("//Device[2]/Pix") & space.Read("//Device[2]/Location_Pix"))
         End Using
     End Sub
+
+    <Fact>
+    Public Sub ACancelAfterAnyEarlierDialogIsSeenAsACancel()
+        Using space
+            space.Change("//Datasheet", "gone.txt")
+            space.Browse("/Formulary/Parts", 0)
+            space.Edit(Sub() editor.BtnEditgetdata.PerformClick(),
+                       Sub() editor.BtnEditsetdata.PerformClick(), space.Choose(Nothing), space.Answer(),
+                       Sub() Workspace.Click(editor.PixEditItem), space.Choose("elsewhere.jpg"), space.Answer(),
+                       Sub() Workspace.Click(editor.PixEditItem), space.Choose(Nothing), space.Answer(),
+                       Sub() editor.TabControl1.SelectedTab = editor.TabPage2,
+                       Sub() editor.btnnewdataset.PerformClick(), space.Choose("sheet.txt"), space.Answer(),
+                       Sub() editor.btnsetnewpix.PerformClick(), space.Choose(Nothing),
+                       Sub() editor.btnnewexit.PerformClick())
+            Assert.Equal({"This operation is cancelled", "Item Pictures can only come from the ImagesFolder", "This operation is cancelled", "The Datasheet is chosen"}, space.Said)
+            Assert.Equal("gone.txt", space.Read("//Datasheet"))
+            Assert.Equal("", space.Read("//Pix"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AnItemWithAPictureAndNoDatasheetHidesGetDatasheet()
+        Using space
+            space.Change("//Datasheet", "")
+            space.Change("//Pix", image)
+            space.Browse("/Formulary/Parts", 0)
+            Dim visible As Boolean = True
+            space.Edit(Sub() visible = editor.BtnEditgetdata.Visible,
+                       Sub() editor.BtnEditexit.PerformClick())
+            Assert.False(visible)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub APictureThatIsNotAGraphicIsToldAndTheRestIsShown()
+        Using space
+            space.Change("//Location_Pix", "sheet.txt")
+            space.Change("//Pix", image)
+            space.Browse("/Formulary/Parts", 0)
+            Dim shown As Size
+            space.Edit(space.Answer(),
+                       Sub() shown = editor.PixEditItem.Image.Size,
+                       Sub() editor.BtnEditexit.PerformClick())
+            Assert.Equal({"This file is not a graphic"}, space.Said)
+            Assert.Equal(New Size(8, 8), shown)
+        End Using
+    End Sub
 End Class
