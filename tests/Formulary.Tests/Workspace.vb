@@ -13,7 +13,7 @@ Imports Xunit
 Public Class Workspace
     Implements IDisposable
 
-    Public Const Item As String = "<Device><Name>{0}</Name><Pkg>0805</Pkg><Description>resistor</Description><Location>Bin 1</Location><Value>10k</Value><Value_Num>10000</Value_Num><Qty>5</Qty><Cost>0.1</Cost><Source>Shop</Source><Partnum>RC{0}</Partnum><Date>2026</Date><Datasheet>{1}</Datasheet><Location_Pix>{2}</Location_Pix><Pix>{3}</Pix></Device>"
+    Const Item As String = "<Device><Name>{0}</Name><Pkg>0805</Pkg><Description>resistor</Description><Location>Bin 1</Location><Value>10k</Value><Value_Num>10000</Value_Num><Qty>5</Qty><Cost>0.1</Cost><Source>Shop</Source><Partnum>RC{0}</Partnum><Date>2026</Date><Datasheet>{1}</Datasheet><Location_Pix>{2}</Location_Pix><Pix>{3}</Pix></Device>"
     Public ReadOnly Folder As String
     ''' <summary>What each message box said, in order.</summary>
     Public ReadOnly Said As New List(Of String)
@@ -23,7 +23,7 @@ Public Class Workspace
         Return String.Format(Item, name, datasheet, locationpix, pix)
     End Function
 
-    ''' <summary>Makes Datasheets/ with Formulary.xml holding root, and shows the main window.</summary>
+    ''' <summary>Makes Datasheets/ with Formulary.xml holding root, Images/, Locations/ and no_image.jpg.</summary>
     Public Sub New(root As String)
         Folder = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName(), "Datasheets")
         Directory.CreateDirectory(Path.Combine(Folder, "Images"))
