@@ -334,6 +334,9 @@ Public Class popup
         ' FileOk fires only when the user confirms a file, so this is the only place a real path
         ' reaches tempholder.
         tempholder = OpenFileDialog1.FileName
+        ' Blank again, so the next dialog opens in its InitialDirectory: Mono opens a dialog in the
+        ' folder of a FileName that holds a full path.
+        OpenFileDialog1.FileName = ""
     End Sub
     '-----Save new item----
     Private Sub btnnewsave_Click(sender As System.Object, e As System.EventArgs) Handles btnnewsave.Click
