@@ -4,7 +4,6 @@ Imports Xunit
 ''' <summary>The editor's jobs, each opened from the main window as a user does.</summary>
 Public Class EditorTests
     Const Sample As String = "<Formulary><Resistors>{0}{1}<SMD>{2}</SMD></Resistors></Formulary>"
-    Const NoItem As String = "There is no item selected.  Return to the main page and select an item to edit"
     ReadOnly space As New Workspace(String.Format(Sample, Workspace.Device("R1"), Workspace.Device("R2"), Workspace.Device("R3")))
 
     ReadOnly Property editor As Global.Formulary.popup
@@ -18,7 +17,7 @@ Public Class EditorTests
         Using space
             space.Browse("/Formulary/Resistors")
             space.Edit(space.Answer(), Sub() editor.BtnEditexit.PerformClick())
-            Assert.Equal({NoItem}, space.Said)
+            Assert.Equal({Workspace.NoItem}, space.Said)
             space.Main.DataGridView1.Rows(1).Selected = True
             Dim shown As New List(Of Object)
             space.Edit(Sub() shown.AddRange({editor.txtpath.Text, editor.txtfrm2name.Text, editor.txtfrm2date.Text, editor.PixEditItem.Image?.Size, editor.pixeditloc.Image?.Size}),
@@ -85,7 +84,7 @@ Public Class EditorTests
                        Sub() editor.btnnewclear.PerformClick(),
                        Sub() boxes.Add(editor.txtnewdesc.Text),
                        Sub() editor.btnnewexit.PerformClick())
-            Assert.Equal({NoItem, "File Saved"}, space.Said)
+            Assert.Equal({Workspace.NoItem, "File Saved"}, space.Said)
             Assert.Equal({"", ""}, boxes)
             Assert.Equal("C93", space.Read("/Formulary/Resistors/*[last()]/Name") & space.Read("/Formulary/Resistors/Device[3]/Qty"))
             Assert.Equal({"R1", "R2", "C9"}, space.Rows())
@@ -102,7 +101,7 @@ Public Class EditorTests
                        Sub() editor.btnaddcat.PerformClick(), space.Answer(),
                        Sub() editor.txtnewcat.Text = "Diodes",
                        Sub() editor.btnaddcat.PerformClick(), space.Answer())
-            Assert.Equal({NoItem, "Categories can't contain spaces", "Category Saved"}, space.Said)
+            Assert.Equal({Workspace.NoItem, "Categories can't contain spaces", "Category Saved"}, space.Said)
             Assert.Equal({"Formulary", "Formulary/Resistors", "Formulary/Resistors/SMD", "Formulary/Resistors/Diodes"}, space.Categories())
         End Using
     End Sub
@@ -119,7 +118,7 @@ Public Class EditorTests
                        Sub() editor.Btndelcat.PerformClick(), space.Answer(DialogResult.Yes), space.Answer(),
                        Sub() editor.btncatcanx.PerformClick())
             Const Sure As String = "This will delete both the category and everything it contains.  Are You Sure?"
-            Assert.Equal({NoItem, Sure, Sure, "The category and all of its items have been deleted"}, space.Said)
+            Assert.Equal({Workspace.NoItem, Sure, Sure, "The category and all of its items have been deleted"}, space.Said)
             Assert.Equal("R3", kept)
             Assert.Null(space.Read("/Formulary/Resistors/SMD"))
             Assert.Equal({"Formulary", "Formulary/Resistors"}, space.Categories())

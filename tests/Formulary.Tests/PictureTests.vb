@@ -105,7 +105,7 @@ Public Class PictureTests
                        Sub() shown.AddRange({editor.PixNewItem.Image.Size, editor.PixNewLoc.Image.Size}),
                        Sub() editor.btnnewsave.PerformClick(), space.Answer(),
                        Sub() editor.btnnewexit.PerformClick())
-            Assert.Equal({"There is no item selected.  Return to the main page and select an item to edit", "The Datasheet is chosen", "Item Pictures can only come from the Images Folder", "File Saved"}, space.Said)
+            Assert.Equal({Workspace.NoItem, "The Datasheet is chosen", "Item Pictures can only come from the Images Folder", "File Saved"}, space.Said)
             Assert.Equal({New Size(8, 8), New Size(6, 6)}, shown)
             Assert.Equal("sheet.txt" & image & location, space.Read("//Device[2]/Datasheet") & space.Read("//Device[2]/Pix") & space.Read("//Device[2]/Location_Pix"))
         End Using

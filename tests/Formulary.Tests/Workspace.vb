@@ -14,6 +14,8 @@ Public Class Workspace
     Implements IDisposable
 
     Const Item As String = "<Device><Name>{0}</Name><Pkg>0805</Pkg><Description>resistor</Description><Location>Bin 1</Location><Value>10k</Value><Value_Num>10000</Value_Num><Qty>5</Qty><Cost>0.1</Cost><Source>Shop</Source><Partnum>RC{0}</Partnum><Date>2026</Date><Datasheet>{1}</Datasheet><Location_Pix>{2}</Location_Pix><Pix>{3}</Pix></Device>"
+    ''' <summary>What the editor says when it opens with no row selected.</summary>
+    Public Const NoItem As String = "There is no item selected.  Return to the main page and select an item to edit"
     Public ReadOnly Folder As String
     ''' <summary>What each message box said, in order.</summary>
     Public ReadOnly Said As New List(Of String)
