@@ -483,10 +483,11 @@ Public Class popup
     '--------------
 
     Private Sub btnaddcat_Click(sender As System.Object, e As System.EventArgs) Handles btnaddcat.Click
-        ' The text becomes an XML element name, so it must be a valid one. Only spaces are
-        ' rejected here.
+        ' The text becomes an XML element name, so it must be a valid one without a prefix.
         If txtnewcat.Text.Contains(" ") Then
             MsgBox("Categories can't contain spaces")
+        ElseIf Not XmlReader.IsName(txtnewcat.Text) OrElse txtnewcat.Text.Contains(":") Then
+            MsgBox("This is not a valid category name")
         Else
 
             MyFile.Load(FileLoc)

@@ -92,16 +92,18 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub AddCategoryAddsItUnderTheSelectedOneButNotWithASpace()
+    Public Sub AddCategoryAddsItUnderTheSelectedOneButNotWithASpaceOrAnInvalidName()
         Using space
             space.Browse("/Formulary/Resistors")
             space.Edit(space.Answer(),
                        Sub() editor.TabControl1.SelectedTab = editor.TabPage3,
                        Sub() editor.txtnewcat.Text = "Big Caps",
                        Sub() editor.btnaddcat.PerformClick(), space.Answer(),
+                       Sub() editor.txtnewcat.Text = "1st",
+                       Sub() editor.btnaddcat.PerformClick(), space.Answer(),
                        Sub() editor.txtnewcat.Text = "Diodes",
                        Sub() editor.btnaddcat.PerformClick(), space.Answer())
-            Assert.Equal({Workspace.NoItem, "Categories can't contain spaces", "Category Saved"}, space.Said)
+            Assert.Equal({Workspace.NoItem, "Categories can't contain spaces", "This is not a valid category name", "Category Saved"}, space.Said)
             Assert.Equal({"Formulary", "Formulary/Resistors", "Formulary/Resistors/SMD", "Formulary/Resistors/Diodes"}, space.Categories())
         End Using
     End Sub
