@@ -427,7 +427,11 @@ Public Class popup
                 locnewfilename = Path.Combine("Locations", filename)
                 ' Loads through the relative path, so the picture must also be reachable from the
                 ' working directory.
-                PixNewLoc.Image = Image.FromFile(locnewfilename)
+                Try
+                    PixNewLoc.Image = Image.FromFile(locnewfilename)
+                Catch ex As Exception
+                    MessageBox.Show("This file is not a graphic")
+                End Try
             Else
                 MsgBox("The Location picture can only be in the Locations folder")
             End If
@@ -444,7 +448,11 @@ Public Class popup
             If Path.GetDirectoryName(tempholder).Contains(Path.Combine("Datasheets", "Images")) Then
                 filename = Path.GetFileName(tempholder)
                 pixnewfilename = Path.Combine("Images", filename)
-                PixNewItem.Image = Image.FromFile(pixnewfilename)
+                Try
+                    PixNewItem.Image = Image.FromFile(pixnewfilename)
+                Catch ex As Exception
+                    MessageBox.Show("This file is not a graphic")
+                End Try
             Else
                 MsgBox("Item Pictures can only come from the Images Folder")
             End If

@@ -19,6 +19,7 @@ Public Class PictureTests
         space.Picture(location, 6)
         space.Picture("elsewhere.jpg", 8)
         File.WriteAllText(Path.Combine(space.Folder, "sheet.txt"), "the datasheet")
+        File.WriteAllText(Path.Combine(space.Folder, "Images", "notes.txt"), "not a picture")
     End Sub
 
     <Fact>
@@ -100,12 +101,13 @@ Public Class PictureTests
                        Sub() editor.txtnewname.Text = "N1",
                        Sub() editor.btnnewdataset.PerformClick(), space.Choose("sheet.txt"), space.Answer(),
                        Sub() editor.btnsetnewpix.PerformClick(), space.Choose("elsewhere.jpg"), space.Answer(),
+                       Sub() editor.btnsetnewpix.PerformClick(), space.Choose(Path.Combine("Images", "notes.txt")), space.Answer(),
                        Sub() editor.btnsetnewpix.PerformClick(), space.Choose(image),
                        Sub() editor.btnsetnewloc.PerformClick(), space.Choose(location),
                        Sub() shown.AddRange({editor.PixNewItem.Image.Size, editor.PixNewLoc.Image.Size}),
                        Sub() editor.btnnewsave.PerformClick(), space.Answer(),
                        Sub() editor.btnnewexit.PerformClick())
-            Assert.Equal({Workspace.NoItem, "The Datasheet is chosen", "Item Pictures can only come from the Images Folder", "File Saved"}, space.Said)
+            Assert.Equal({Workspace.NoItem, "The Datasheet is chosen", "Item Pictures can only come from the Images Folder", "This file is not a graphic", "File Saved"}, space.Said)
             Assert.Equal({New Size(8, 8), New Size(6, 6)}, shown)
             Assert.Equal("sheet.txt" & image & location, space.Read("//Device[2]/Datasheet") & space.Read("//Device[2]/Pix") & space.Read("//Device[2]/Location_Pix"))
         End Using
