@@ -540,8 +540,9 @@ Public Class popup
         'Delete Category
         MyFile.Load(FileLoc)
         Dim MyNode As XmlNode = MyFile.SelectSingleNode(Navigate.addnewcategory)
-        ' If the XPath matches nothing, nothing happens and no message is shown.
-        If MyNode IsNot Nothing Then
+        ' If the XPath matches nothing, or the top category that the file can't be saved without,
+        ' nothing happens and no message is shown.
+        If MyNode IsNot Nothing AndAlso MyNode IsNot MyFile.DocumentElement Then
             Dim MyDialogResult As MsgBoxResult = MsgBox("This will delete both the category and everything it contains.  Are You Sure?", vbYesNo, "Delete Category")
             If MyDialogResult = MsgBoxResult.Yes Then
                 ' Removing the node also removes every item beneath it.

@@ -109,8 +109,13 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub DeleteCurrentCategoryRemovesItWithItsItemsOnYesOnly()
+    Public Sub DeleteCurrentCategoryRemovesItWithItsItemsOnYesOnlyButNeverTheTop()
         Using space
+            space.Browse("/Formulary")
+            space.Edit(space.Answer(),
+                       Sub() editor.TabControl1.SelectedTab = editor.TabPage3,
+                       Sub() editor.Btndelcat.PerformClick(),
+                       Sub() editor.btncatcanx.PerformClick())
             space.Browse("/Formulary/Resistors/SMD")
             Dim kept As String = Nothing
             space.Edit(space.Answer(),
@@ -120,7 +125,7 @@ Public Class EditorTests
                        Sub() editor.Btndelcat.PerformClick(), space.Answer(DialogResult.Yes), space.Answer(),
                        Sub() editor.btncatcanx.PerformClick())
             Const Sure As String = "This will delete both the category and everything it contains.  Are You Sure?"
-            Assert.Equal({Workspace.NoItem, Sure, Sure, "The category and all of its items have been deleted"}, space.Said)
+            Assert.Equal({Workspace.NoItem, Workspace.NoItem, Sure, Sure, "The category and all of its items have been deleted"}, space.Said)
             Assert.Equal("R3", kept)
             Assert.Null(space.Read("/Formulary/Resistors/SMD"))
             Assert.Equal({"Formulary", "Formulary/Resistors"}, space.Categories())
