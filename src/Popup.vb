@@ -81,8 +81,10 @@ Public Class popup
         ' An empty picture path shows no_image.jpg from the working directory instead.
         If MyNode.ChildNodes(12).InnerText <> "" Then
             Try
-                Dim bmp As New Bitmap(Image.FromFile(MyNode.ChildNodes(12).InnerText))
-                pixeditloc.Image = Image.FromFile(MyNode.ChildNodes(12).InnerText)
+                ' A copy is shown, so the file is read once and released at once.
+                Using bmp As Image = Image.FromFile(MyNode.ChildNodes(12).InnerText)
+                    pixeditloc.Image = New Bitmap(bmp)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("This file is not a graphic")
 
@@ -92,8 +94,9 @@ Public Class popup
         End If
         If MyNode.ChildNodes(13).InnerText <> "" Then
             Try
-                Dim bmp As New Bitmap(Image.FromFile(MyNode.ChildNodes(13).InnerText))
-                PixEditItem.Image = Image.FromFile(MyNode.ChildNodes(13).InnerText)
+                Using bmp As Image = Image.FromFile(MyNode.ChildNodes(13).InnerText)
+                    PixEditItem.Image = New Bitmap(bmp)
+                End Using
             Catch ex As Exception
                 MessageBox.Show("This file is not a graphic")
 
