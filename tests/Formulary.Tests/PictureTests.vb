@@ -54,7 +54,7 @@ Public Class PictureTests
     End Sub
 
     <Fact>
-    Public Sub SetDatasheetStoresTheFileNameAtOnce()
+    Public Sub SetDatasheetStoresTheFileNameAtOnceAndALaterCancelIsSeen()
         Using space
             space.Change("//Datasheet", "")
             space.Browse("/Formulary/Parts", 0)
@@ -64,8 +64,9 @@ Public Class PictureTests
                        Sub() editor.BtnEditsetdata.PerformClick(), space.Choose(Path.Combine("Images", "..", "sheet.txt")), space.Answer(),
                        Sub() stored = space.Read("//Datasheet"),
                        Sub() visible.Add(editor.BtnEditgetdata.Visible),
+                       Sub() editor.BtnEditsetdata.PerformClick(), space.Choose(Nothing), space.Answer(),
                        Sub() editor.BtnEditexit.PerformClick())
-            Assert.Equal({"The Datasheet is chosen"}, space.Said)
+            Assert.Equal({"The Datasheet is chosen", "This operation is cancelled"}, space.Said)
             Assert.Equal("sheet.txt", stored)
             Assert.Equal({False, True}, visible)
         End Using
