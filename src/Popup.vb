@@ -345,9 +345,13 @@ Public Class popup
     Private Sub btnnewsave_Click(sender As System.Object, e As System.EventArgs) Handles btnnewsave.Click
 
         MyFile.Load(FileLoc)
-        ' Navigate.newcategory must select an existing node. The new Device is appended as its
-        ' last child.
+        ' The new Device is appended as the last child of the node that Navigate.newcategory
+        ' selects. A category deleted since it was selected selects nothing.
         Dim MyNode As XmlNode = MyFile.SelectSingleNode(Navigate.newcategory)
+        If MyNode Is Nothing Then
+            MsgBox("The selected category no longer exists.  Return to the main page and select a category")
+            Exit Sub
+        End If
         ' The children below are appended in the fixed order that Refresh and editsave index by
         ' position. Adding, removing or reordering them changes which field each index means.
         Dim element As XmlNode = MyFile.CreateNode(XmlNodeType.Element, "Device", "")
@@ -505,6 +509,10 @@ Public Class popup
             ' The new category is added as a child of the node that Navigate.addnewcategory
             ' selects.
             Dim MyNode As XmlNode = MyFile.SelectSingleNode(Navigate.addnewcategory)
+            If MyNode Is Nothing Then
+                MsgBox("The selected category no longer exists.  Return to the main page and select a category")
+                Exit Sub
+            End If
             Dim element As XmlNode = MyFile.CreateNode(XmlNodeType.Element, txtnewcat.Text, "")
             Dim MyNode4 = MyNode.AppendChild(element)
             MyFile.Save(FileLoc)

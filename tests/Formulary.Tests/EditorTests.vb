@@ -109,7 +109,7 @@ Public Class EditorTests
     End Sub
 
     <Fact>
-    Public Sub DeleteCurrentCategoryRemovesItWithItsItemsOnYesOnlyButNeverTheTop()
+    Public Sub DeleteCurrentCategoryRemovesItWithItsItemsOnYesOnlyButNeverTheTopAndNothingIsAddedToIt()
         Using space
             space.Browse("/Formulary")
             space.Edit(space.Answer(),
@@ -123,9 +123,14 @@ Public Class EditorTests
                        Sub() editor.Btndelcat.PerformClick(), space.Answer(DialogResult.No),
                        Sub() kept = space.Read("/Formulary/Resistors/SMD/Device/Name"),
                        Sub() editor.Btndelcat.PerformClick(), space.Answer(DialogResult.Yes), space.Answer(),
-                       Sub() editor.btncatcanx.PerformClick())
+                       Sub() editor.txtnewcat.Text = "Big",
+                       Sub() editor.btnaddcat.PerformClick(), space.Answer(),
+                       Sub() editor.TabControl1.SelectedTab = editor.TabPage2,
+                       Sub() editor.btnnewsave.PerformClick(), space.Answer(),
+                       Sub() editor.btnnewexit.PerformClick())
             Const Sure As String = "This will delete both the category and everything it contains.  Are You Sure?"
-            Assert.Equal({Workspace.NoItem, Workspace.NoItem, Sure, Sure, "The category and all of its items have been deleted"}, space.Said)
+            Const Gone As String = "The selected category no longer exists.  Return to the main page and select a category"
+            Assert.Equal({Workspace.NoItem, Workspace.NoItem, Sure, Sure, "The category and all of its items have been deleted", Gone, Gone}, space.Said)
             Assert.Equal("R3", kept)
             Assert.Null(space.Read("/Formulary/Resistors/SMD"))
             Assert.Equal({"Formulary", "Formulary/Resistors"}, space.Categories())
