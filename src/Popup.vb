@@ -184,7 +184,7 @@ Public Class popup
 
     End Sub
 
-    Private Sub PictureBox1_Click(sender As System.Object, e As System.EventArgs) Handles PixEditItem.Click
+    Private Sub PixEditItem_Click(sender As System.Object, e As System.EventArgs) Handles PixEditItem.Click
         'picture chooser launch
         OpenFileDialog1.Title = "Please Select a File"
         OpenFileDialog1.InitialDirectory = Path.Combine(Application.StartupPath(), "Images")
